@@ -53,7 +53,7 @@ Public Class AutoUpdate
 		Loop
 	End Sub
 
-	Public Function AutoUpdate(ByVal productName As String, ByVal releaseType As String) As Array
+	Public Function CheckForUpdates(ByVal productName As String, ByVal releaseType As String) As Array
 		Dim myApp As New AssemblyInfo
 		Dim result As System.Array
 		Dim xml_Success As Boolean = False
