@@ -61,9 +61,9 @@ Module MainModule
             Application.Exit()
         Else
             startup.ShowDialog()
+            configOpen = False
             'Make sure all of our preference file settings are there
             verifyPrefs()
-            configOpen = False
 
             'Initialize out AutoUpdate Object
             myAutoUpdate.AutoUpdate_OnAppStart()
@@ -191,10 +191,10 @@ Module MainModule
         End If
 
         'Make sure the file is there
-        If Not File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\MouseTrap.xml") Then
+        If Not File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\AmbientSched.xml") Then
             'If the file isnt' there copy it from this folder.
             If File.Exists(Environment.CurrentDirectory & "\Defaults.xml") Then
-                File.Copy(Environment.CurrentDirectory & "\Defaults.xml", Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\MouseTrap.xml") 'Copy FILENAME if it exists from this folder to the defined location
+                File.Copy(Environment.CurrentDirectory & "\Defaults.xml", Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\AmbientSched.xml") 'Copy FILENAME if it exists from this folder to the defined location
                 fileExists = True
                 fileExists = False ' temp override so we always get prefs from setup
             Else

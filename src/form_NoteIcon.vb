@@ -36,7 +36,7 @@ Public Class form_NoteIcon
         displayPopup = myPrefs.GetSettingStr("Preferences", "DisplayPopup", False)
         popupLoc = myPrefs.GetSettingInt("Preferences", "PopupLocation", 0)
         deviceType = myPrefs.GetSettingInt("Preferences", "DeviceType", 0)
-        AmbPort = myPrefs.GetSettingInt("Preferences", "AmbientPort", 0)
+        AmbPort = myPrefs.GetSettingInt("Preferences", "AmbPort", 0)
         AmbBrightness = myPrefs.GetSettingInt("Preferences", "OrbBrightness", 1)
         BBElecType = myPrefs.GetSettingInt("Preferences", "BBType", 0)
         BBPort = myPrefs.GetSettingInt("Preferences", "BBPort", 0)
