@@ -42,7 +42,7 @@ Module Orb
         tcgetattr(slave, termios)
         cfmakeraw(termios)
         tcsetattr(slave, 0, termios)
-        If IO.File.Exists(port) Then IO.File.Delete(port)
+        IO.File.Delete(port)
         If symlink(slavePath, port) <> 0 Then Throw New Exception("Cannot link " & port)
         Log("Orb stand-in on " & port & " (" & slavePath & ")")
 
