@@ -5,7 +5,7 @@
 '     <appointment start="9:00" end="10:00" busyStatus="busy" subject="Stand-up" />
 '   </calendar>
 ' start and end are invariant dates and times (2026-12-15T09:00); a time alone is today.
-' busyStatus is free, tentative, busy or outOfOffice.
+' busyStatus is free, tentative, busy or outOfOffice; a subject is allowed and not read.
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -56,7 +56,6 @@ Namespace Global.Microsoft.Office.Interop.Outlook
                     item.Start = Date.Parse(node.GetAttribute("start"), CultureInfo.InvariantCulture)
                     item.End = Date.Parse(node.GetAttribute("end"), CultureInfo.InvariantCulture)
                     item.BusyStatus = [Enum].Parse(GetType(OlBusyStatus), "ol" & node.GetAttribute("busyStatus"), True)
-                    item.Subject = node.GetAttribute("subject")
                     list.Add(item)
                 Next
                 Return New Items(list)
@@ -68,7 +67,6 @@ Namespace Global.Microsoft.Office.Interop.Outlook
         Public Start As Date
         Public [End] As Date
         Public BusyStatus As OlBusyStatus
-        Public Subject As String
     End Class
 
     Public Class Items
@@ -91,7 +89,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
         Public Function Restrict(ByVal filter As String) As Items
             Dim clauses As New List(Of Match)
             For Each part As String In Regex.Split(filter, "\s+and\s+", RegexOptions.IgnoreCase)
-                Dim m As Match = Regex.Match(part, "^\s*\[(Start|End)\]\s*(>=|<=|<>|=|<|>)\s*'([^']*)'\s*$", RegexOptions.IgnoreCase)
+                Dim m As Match = Regex.Match(part, "^\s*\[(Start|End)\]\s*(>=|<=|<)\s*'([^']*)'\s*$", RegexOptions.IgnoreCase)
                 If Not m.Success Then Throw New ArgumentException("Cannot parse the condition: " & part)
                 clauses.Add(m)
             Next
@@ -104,16 +102,11 @@ Namespace Global.Microsoft.Office.Interop.Outlook
                         Case ">=" : passes = passes And c >= 0
                         Case "<=" : passes = passes And c <= 0
                         Case "<" : passes = passes And c < 0
-                        Case ">" : passes = passes And c > 0
-                        Case "=" : passes = passes And c = 0
-                        Case "<>" : passes = passes And c <> 0
                     End Select
                 Next
                 If passes Then kept.Add(item)
             Next
-            Dim result As New Items(kept)
-            result.IncludeRecurrences = IncludeRecurrences
-            Return result
+            Return New Items(kept)
         End Function
 
         Public Function GetFirst() As Object
