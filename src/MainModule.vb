@@ -58,6 +58,7 @@ Module MainModule
             Dim RunningProcess As Process() = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
             'More than one instance of the current process exists.
 
+            fNoteIcon.NotifyIcon1.Visible = False
             Application.Exit()
         Else
             startup.ShowDialog()
@@ -107,6 +108,7 @@ Module MainModule
             End Try
         End If
 
+        fNoteIcon.NotifyIcon1.Visible = False
         Application.Exit()
 
     End Sub

@@ -40,6 +40,14 @@ Public Class OrbTests
     End Sub
 
     <Fact>
+    Public Sub QuitClearsTheLampAndHidesTheTrayIcon()
+        Assert.True(fNoteIcon.NotifyIcon1.Visible)
+        shutdownApp()
+        Assert.NotNull(orb.WaitFor("~GT: clear"))
+        Assert.False(fNoteIcon.NotifyIcon1.Visible)
+    End Sub
+
+    <Fact>
     Public Sub CheckPortFillsTheDeviceFieldsFromAReplyAndKeepsThemWithoutOne()
         AmbBrightness = 2
         doUpdates(1, Now)
