@@ -86,9 +86,9 @@ Public Class form_Config
         ' reapplied from the red choice.
         If intMinutes < 9 Then
             ' The refresh fires one minute before the red lead time. For example, red 5 gives
-            ' (5-1)*60*1000 = 240000 ms. For red of 9 minutes or more, the interval stays at 9
-            ' minutes.
-            fNoteIcon.timer_RefreshSchedule.Interval = ((intMinutes - 1) * 60) * 1000
+            ' (5-1)*60*1000 = 240000 ms; red 1 keeps one minute, as a timer takes no 0 ms interval.
+            ' For red of 9 minutes or more, the interval stays at 9 minutes.
+            fNoteIcon.timer_RefreshSchedule.Interval = (Math.Max(intMinutes - 1, 1) * 60) * 1000
         Else
             fNoteIcon.timer_RefreshSchedule.Interval = 540000 '9 min
         End If
@@ -172,8 +172,8 @@ Public Class form_Config
 
         ' These assignments raise the change handlers wired with Handles, so prefsChanged is
         ' normally already True by the end of Load.
-        combo_YellowMinutes.SelectedText = myPrefs.GetSettingStr("Preferences", "YellowMinutes", "15")
-        combo_RedMinutes.SelectedText = myPrefs.GetSettingStr("Preferences", "RedMinutes", "5")
+        combo_YellowMinutes.Text = myPrefs.GetSettingStr("Preferences", "YellowMinutes", "15")
+        combo_RedMinutes.Text = myPrefs.GetSettingStr("Preferences", "RedMinutes", "5")
         ' The check boxes are saved as "True"/"False" strings and converted back to Boolean here.
         cbox_includeFree.Checked = myPrefs.GetSettingStr("Preferences", "IncludeFreeMeetings", False)
         cbox_includeTentative.Checked = myPrefs.GetSettingStr("Preferences", "IncludeTentativeMeetings", True)

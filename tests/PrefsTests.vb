@@ -26,4 +26,19 @@ Public Class PrefsTests
         conf.btn_OK.PerformClick()
         Assert.Equal(2, AmbPort)
     End Sub
+
+    <Fact>
+    Public Sub TheDialogSelectsTheSavedAlertMinutesAndSavesARedOfOneMinute()
+        Directory.CreateDirectory(folder)
+        myPrefs.SaveSettingStr("Preferences", "YellowMinutes", "30")
+        myPrefs.SaveSettingStr("Preferences", "RedMinutes", "10")
+        Dim conf As New form_Config
+        conf.Show()
+        Assert.Equal(2, conf.combo_YellowMinutes.SelectedIndex)
+        Assert.Equal(3, conf.combo_RedMinutes.SelectedIndex)
+        conf.combo_RedMinutes.SelectedIndex = 5
+        conf.btn_OK.PerformClick()
+        Assert.Equal(60000, fNoteIcon.timer_RefreshSchedule.Interval)
+        Assert.Equal(1, RedTime)
+    End Sub
 End Class
