@@ -90,9 +90,10 @@ Public Class AutoUpdate
 				'doesn't matter
 			End Try
 
-			' Compared as text, not as numbers, so the manifest entry must use the same four-part
-			' form that Version.ToString gives, such as 2.1.0.5.
-			If result.GetValue(1) > String.Format("{0}", myApp.Version) Then
+			' Compared as version numbers, part by part, so 1.10 is newer than 1.9. An entry that is
+			' not a version number, such as a missing one, offers no update.
+			Dim newest As Version = Nothing
+			If Version.TryParse(result.GetValue(1), newest) AndAlso newest > New Version(myApp.Version) Then
 				result.SetValue("3", 0) 'We have a new version
 				InstallDownload = AutoUpdate_Dialog(result.GetValue(2)) 'Prompt user
 				If InstallDownload = True Then

@@ -164,9 +164,10 @@ Public Class form_Config
         lbl_CurrentVersion.Text = String.Format("{0}", myAssembly.Version)
         lbl_LastChecked.Text = myPrefs.GetSettingStr("AutoUpdate", "LastChecked", "Never")
         lbl_NewVersion.Text = myPrefs.GetSettingStr("AutoUpdate", "MostRecent", "Unknown")
-        ' The stored newest version is compared with the running one as strings, and only when a
-        ' check has stored something other than "Unknown".
-        If Not lbl_NewVersion.Text = "Unknown" And lbl_NewVersion.Text > lbl_CurrentVersion.Text Then 'There's a new version
+        ' The stored newest version is compared with the running one as version numbers, part by
+        ' part, and only when a check has stored a version rather than "Unknown".
+        Dim newest As Version = Nothing
+        If Not lbl_NewVersion.Text = "Unknown" AndAlso Version.TryParse(lbl_NewVersion.Text, newest) AndAlso newest > New Version(lbl_CurrentVersion.Text) Then 'There's a new version
             btn_VersionCheck.Text = "Get Update Now"
         End If
 
