@@ -10,9 +10,10 @@ Public Class form_Popup
         Dim _bmp As System.Drawing.Bitmap = CType(Me.BackgroundImage, Bitmap)
 
         ' Pixel (10,10) is taken as the background colour, so the image must be a Bitmap at least
-        ' 11 pixels square.
-        _bmp.MakeTransparent(_bmp.GetPixel(10, 10))
-        Me.TransparencyKey = _bmp.GetPixel(10, 10)
+        ' 11 pixels square. It is read before MakeTransparent clears it.
+        Dim background As Color = _bmp.GetPixel(10, 10)
+        _bmp.MakeTransparent(background)
+        Me.TransparencyKey = background
 
     End Sub
 

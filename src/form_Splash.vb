@@ -9,9 +9,10 @@ Public Class form_Splash
         'Add any initialization after the InitializeComponent() call
         'Make the bitmap transparent
         Dim bmpGif As Bitmap = PictureBox1.Image
-        bmpGif.MakeTransparent(bmpGif.GetPixel(10, 10))
+        Dim background As Color = bmpGif.GetPixel(10, 10)
+        bmpGif.MakeTransparent(background)
         Me.BackgroundImage = bmpGif
-        Me.TransparencyKey = bmpGif.GetPixel(10, 10)
+        Me.TransparencyKey = background
     End Sub
 
     Private Sub timer_Splash_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_Splash.Tick

@@ -60,6 +60,14 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub ThePopupAndTheSplashKeyOutTheBackgroundColourOfTheirImages()
+        Dim popupImage As Drawing.Bitmap = New Resources.ResourceManager(GetType(form_Popup)).GetObject("$this.BackgroundImage")
+        Assert.Equal(popupImage.GetPixel(10, 10), New form_Popup().TransparencyKey)
+        Dim splashImage As Drawing.Bitmap = New Resources.ResourceManager(GetType(form_Splash)).GetObject("PictureBox1.Image")
+        Assert.Equal(splashImage.GetPixel(10, 10), New form_Splash().TransparencyKey)
+    End Sub
+
+    <Fact>
     Public Sub AnUnreadableCalendarReportsAnError()
         Environment.SetEnvironmentVariable("OUTLOOK_CALENDAR", "/nonexistent/calendar.xml")
         Assert.Equal(-1, Check(15, 5))
