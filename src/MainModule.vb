@@ -195,7 +195,7 @@ Module MainModule
         'Make sure the file is there
         If Not File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\AmbientSched.xml") Then
             'If the file isnt' there copy it from this folder.
-            If File.Exists(Environment.CurrentDirectory & "\Defaults.xml") Then
+            If fileCreated And File.Exists(Environment.CurrentDirectory & "\Defaults.xml") Then
                 File.Copy(Environment.CurrentDirectory & "\Defaults.xml", Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DalleLor\AmbientSched.xml") 'Copy FILENAME if it exists from this folder to the defined location
                 fileExists = True
                 fileExists = False ' temp override so we always get prefs from setup
@@ -430,6 +430,8 @@ Module MainModule
         fNoteIcon.NotifyIcon1.Text = "Ambient Schedule"
 
         If displayNote Then
+            ' The icon shown until now is released once a new one replaces it.
+            Dim oldIcon As Drawing.Icon = fNoteIcon.NotifyIcon1.Icon
             Select Case status
                 Case 0
                     'No more meetings
@@ -456,6 +458,9 @@ Module MainModule
                     oStream = a.GetManifestResourceStream("AmbientSchedule.asr16.ico")
                     fNoteIcon.NotifyIcon1.Icon = New Drawing.Icon(oStream)
             End Select
+            ' The icon has read the whole stream, so both can go.
+            If oStream IsNot Nothing Then oStream.Close()
+            If oldIcon IsNot Nothing AndAlso oldIcon IsNot fNoteIcon.NotifyIcon1.Icon Then oldIcon.Dispose()
 
             If status = 0 Then
                 fNoteIcon.NotifyIcon1.Text = "No more events today."

@@ -361,6 +361,7 @@ Public Class form_Config
             parseOrbInfo()
 
         Catch ex As Exception
+            m_CommPort.Close()
             MessageBox.Show("Unable to communicate with device")
             tbox_orbInfo_pid.Text = ""
             tbox_orbInfo_vid.Text = ""

@@ -30,8 +30,8 @@ Public Class form_Splash
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-        ' The designer starts the form at opacity 0.
-        Me.Opacity = 1
+        ' The designer starts the form at opacity 0, and the fade-in brings it to full.
+        fadeIn()
     End Sub
 
     Public Sub fadeIn()
