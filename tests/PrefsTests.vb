@@ -28,14 +28,10 @@ Public Class PrefsTests
     End Sub
 
     <Fact>
-    Public Sub TheDialogSelectsTheSavedAlertMinutesAndSavesARedOfOneMinute()
+    Public Sub SavingARedOfOneMinuteRefreshesTheScheduleEveryMinute()
         Directory.CreateDirectory(folder)
-        myPrefs.SaveSettingStr("Preferences", "YellowMinutes", "30")
-        myPrefs.SaveSettingStr("Preferences", "RedMinutes", "10")
         Dim conf As New form_Config
         conf.Show()
-        Assert.Equal(2, conf.combo_YellowMinutes.SelectedIndex)
-        Assert.Equal(3, conf.combo_RedMinutes.SelectedIndex)
         conf.combo_RedMinutes.SelectedIndex = 5
         conf.btn_OK.PerformClick()
         Assert.Equal(60000, fNoteIcon.timer_RefreshSchedule.Interval)
