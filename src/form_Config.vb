@@ -167,7 +167,7 @@ Public Class form_Config
         ' The stored newest version is compared with the running one as version numbers, part by
         ' part, and only when a check has stored a version rather than "Unknown".
         Dim newest As Version = Nothing
-        If Not lbl_NewVersion.Text = "Unknown" AndAlso Version.TryParse(lbl_NewVersion.Text, newest) AndAlso newest > New Version(lbl_CurrentVersion.Text) Then 'There's a new version
+        If Version.TryParse(lbl_NewVersion.Text, newest) AndAlso newest > New Version(lbl_CurrentVersion.Text) Then 'There's a new version
             btn_VersionCheck.Text = "Get Update Now"
         End If
 
