@@ -6,13 +6,13 @@ Public Class AssemblyInfo
 
 	Public ReadOnly Property AsmName() As String
 		Get
-			AsmName = myType.Assembly.GetName.Name.ToString
+			AsmName = myType.Assembly.GetName.Name
 		End Get
 	End Property
 
 	Public ReadOnly Property AsmFQName() As String
 		Get
-			AsmFQName = myType.Assembly.GetName.FullName.ToString
+			AsmFQName = myType.Assembly.GetName.FullName
 		End Get
 	End Property
 

@@ -7,7 +7,7 @@ Public Class form_Popup
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        Dim _bmp As System.Drawing.Bitmap = CType(Me.BackgroundImage, Bitmap)
+        Dim _bmp As Bitmap = Me.BackgroundImage
 
         ' Pixel (10,10) is taken as the background colour, so the image must be a Bitmap at least
         ' 11 pixels square. It is read before MakeTransparent clears it.
