@@ -55,7 +55,6 @@ Module MainModule
 
         'Check for prev instance
         If PrevInstance() Then
-            Dim RunningProcess As Process() = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
             'More than one instance of the current process exists.
 
             fNoteIcon.NotifyIcon1.Visible = False

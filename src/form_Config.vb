@@ -242,8 +242,7 @@ Public Class form_Config
 
     Private Sub btn_VersionCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_VersionCheck.Click
 
-        Dim myStrings As Array = Array.CreateInstance(GetType(String), 3)
-        myStrings = myAutoUpdate.CheckForUpdates("AmbientSchedule", "Default")
+        Dim myStrings As Array = myAutoUpdate.CheckForUpdates("AmbientSchedule", "Default")
         ' Returns an array with values: 
         'Sucess/Fail(1,2,3,4,5)
         'Version number
