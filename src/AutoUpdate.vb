@@ -90,8 +90,8 @@ Public Class AutoUpdate
 				'doesn't matter
 			End Try
 
-			' Compared as version numbers, part by part, so 1.10 is newer than 1.9. An entry that is
-			' not a version number, such as a missing one, offers no update.
+			' Compared as version numbers, part by part. An entry that is not a version number, such
+			' as a missing one, offers no update.
 			Dim newest As Version = Nothing
 			If Version.TryParse(result.GetValue(1), newest) AndAlso newest > New Version(myApp.Version) Then
 				result.SetValue("3", 0) 'We have a new version

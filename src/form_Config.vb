@@ -86,8 +86,8 @@ Public Class form_Config
         ' reapplied from the red choice.
         If intMinutes < 9 Then
             ' The refresh fires one minute before the red lead time. For example, red 5 gives
-            ' (5-1)*60*1000 = 240000 ms; red 1 keeps one minute, as a timer takes no 0 ms interval.
-            ' For red of 9 minutes or more, the interval stays at 9 minutes.
+            ' (5-1)*60*1000 = 240000 ms, and red 1 gives one minute. For red of 9 minutes or more,
+            ' the interval stays at 9 minutes.
             fNoteIcon.timer_RefreshSchedule.Interval = (Math.Max(intMinutes - 1, 1) * 60) * 1000
         Else
             fNoteIcon.timer_RefreshSchedule.Interval = 540000 '9 min

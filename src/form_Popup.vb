@@ -10,7 +10,7 @@ Public Class form_Popup
         Dim _bmp As Bitmap = Me.BackgroundImage
 
         ' Pixel (10,10) is taken as the background colour, so the image must be a Bitmap at least
-        ' 11 pixels square. It is read before MakeTransparent clears it.
+        ' 11 pixels square.
         Dim background As Color = _bmp.GetPixel(10, 10)
         _bmp.MakeTransparent(background)
         Me.TransparencyKey = background
